@@ -92,7 +92,7 @@ ProblemsGenIni:
                     Case "O" 'Otro. Pone al idioma como no activo
                         .Actual = False
                 End Select
-                Select Case vCad(1)
+                Select Case vCad(2)
                     Case "C" 'Completado. Es un idioma traducido completamente
                         .Completo = True
                     Case "P"

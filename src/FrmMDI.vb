@@ -330,9 +330,6 @@ Public Class FrmMDI
             Msg += "formulario principal como en los secundarios sólo funcionarán en la versión registrada."
             Estilo = MsgBoxStyle.Information
             Boton = MsgBox(Msg, Estilo, Titulo)
-            If Boton = MsgBoxResult.Ok Then
-                Exit Sub
-            End If
         End If
 
         ' The defaults are loaded after the menus are set, once the window is being shown.

@@ -14,7 +14,6 @@ Module ModMain
             I = GenerarINIIdiomas()
             frmGenIdi.Text = "Configuración inicial del idioma"
             frmGenIdi.ShowDialog()
-            frmGenIdi.ShowDialog()
         End If
 
         frmCarga.ShowDialog()
