@@ -272,6 +272,8 @@ Public Class FrmInicializacion
             FrmAuxTYN.ShowDialog()
 
             LlenarLstTipyNum()
+            ' The board is wiped so that the timer redraws it without the removed plants.
+            TerrenoPeq.Refresh()
         Else
             BtnModNum.Enabled = False
             BtnElim.Enabled = False
@@ -510,8 +512,9 @@ Public Class FrmInicializacion
                     AuxDB = DivideCad(LstTipyNum.Items(Iter))
                     Iter2 = 0
                     ' Iter2 only advances when a free cell is found. Occupied picks are drawn
-                    ' again.
-                    While Iter2 < CInt(AuxDB(1))
+                    ' again. Only the plants still to place are drawn, so those placed by hand
+                    ' count towards the total.
+                    While Iter2 < PPColocar(Iter).PorPoner
 
 
                         ' Cell coordinates run from 0 to CasH - 1 across and 0 to CasV - 1 down.
