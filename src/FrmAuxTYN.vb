@@ -127,6 +127,8 @@ Public Class FrmAuxTYN
 
                     ' Drops the last slot, which now repeats the entry before it.
                     ReDim Preserve PPColocar(PPColocar.GetUpperBound(0) - 1)
+                    ' The species' plants already on the board go too, as the question says.
+                    If Plantas IsNot Nothing Then Plantas = Array.FindAll(Plantas, Function(P) P.Ident.Nombre <> CmbTipos.Text)
                     Mens = "Operación realizada"
                     Tip = MsgBoxStyle.Information
                     Resp = MsgBox(Mens, Tip, Titu)
