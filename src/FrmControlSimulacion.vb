@@ -23,7 +23,8 @@ Partial Public Class FrmControlSimulacion
 
         ChkMostrar.Checked = True
 
-        If Not Plantas Is Nothing Then
+        ' Plantas is empty rather than Nothing after Empezar de nuevo or a closed run.
+        If Not Plantas Is Nothing AndAlso Plantas.Length > 0 Then
             Dim i, NumColoc As Integer
 
             With CmbIntervalo
