@@ -99,7 +99,7 @@ Public Class FrmElegirEspecies
         Dim Msg As String
         Dim Estilo As Integer
 
-        IO.File.Delete(RutaCoG)
+        If IO.File.Exists(RutaCoG) Then IO.File.Delete(RutaCoG)
         If FuncionesFicheros.GrabarEspecies(RutaCoG, Esp) Then
             Msg = "Operación finalizada"
             Estilo = MsgBoxStyle.Information

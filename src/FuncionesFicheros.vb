@@ -41,7 +41,7 @@ Module FuncionesFicheros
         Return True
 
 Salida:
-        DatoSalida.Close()
+        If DatoSalida IsNot Nothing Then DatoSalida.Close()
         GrabarEspecies = False
     End Function
     ''' <summary>
@@ -53,6 +53,8 @@ Salida:
         Dim Retorno As Boolean
         Dim Txt As String
 
+        ' Every block is appended, so a file chosen to be replaced is emptied first.
+        If IO.File.Exists(Ruta) Then IO.File.Delete(Ruta)
         Retorno = GrabarEspecies(Ruta, Tip)
         If Retorno Then
             Retorno = GrabarPlantaViva(Ruta, Pl)
@@ -106,7 +108,7 @@ Salida:
         Return True
 
 Salida:
-        DatoSalida.Close()
+        If DatoSalida IsNot Nothing Then DatoSalida.Close()
         GrabarPlantaViva = False
     End Function
     Function GrabarSemilla(ByVal Ruta As String, ByVal Se() As Estructuras.Semilla) As Boolean
@@ -138,7 +140,7 @@ Salida:
         Return True
 
 Salida:
-        DatoSalida.Close()
+        If DatoSalida IsNot Nothing Then DatoSalida.Close()
         GrabarSemilla = False
     End Function
 
@@ -171,7 +173,7 @@ Salida:
         Return True
 
 Salida:
-        DatoSalida.Close()
+        If DatoSalida IsNot Nothing Then DatoSalida.Close()
         GrabarPPColocar = False
     End Function
 
@@ -200,7 +202,7 @@ Salida:
         Return True
 
 Salida:
-        DatoSalida.Close()
+        If DatoSalida IsNot Nothing Then DatoSalida.Close()
         Return (False)
     End Function
 
@@ -227,7 +229,7 @@ Salida:
         Return True
 
 Salida:
-        DatoSalida.Close()
+        If DatoSalida IsNot Nothing Then DatoSalida.Close()
         Return (False)
     End Function
     ''' <summary>
@@ -271,7 +273,7 @@ Salida:
         Return X
 
 Salida:
-        Dato.Close()
+        If Dato IsNot Nothing Then Dato.Close()
         Return (Nothing)
     End Function
 
@@ -313,7 +315,7 @@ Salida:
         Return X
 
 Salida:
-        Dato.Close()
+        If Dato IsNot Nothing Then Dato.Close()
         Return (Nothing)
     End Function
     Function LeerSemilla(ByVal Ruta As String) As Estructuras.Semilla()
@@ -351,7 +353,7 @@ Salida:
         Return X
 
 Salida:
-        Dato.Close()
+        If Dato IsNot Nothing Then Dato.Close()
         Return (Nothing)
     End Function
     Function LeerPPColocar(ByVal Ruta As String) As Variables.TiposyNumPorColocar()
@@ -388,7 +390,7 @@ Salida:
         Return X
 
 Salida:
-        Dato.Close()
+        If Dato IsNot Nothing Then Dato.Close()
         Return (Nothing)
     End Function
     ''' <summary>
