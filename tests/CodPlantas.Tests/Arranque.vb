@@ -85,15 +85,18 @@ Public Class Arranque
         Assert.Equal({"Anual", "Bianual"}, Variables.Tipos.Select(Function(T) T.Nombre))
     End Sub
 
-    ''' <summary>El programa real, arrancado como lo arranca su usuario: se contesta el aviso y se
-    ''' elige Archivo > Salir con el ratón.</summary>
+    ''' <summary>El programa real, arrancado como lo arranca su usuario por primera vez: el diálogo de
+    ''' idioma sale una sola vez, después la pantalla de carga y la ventana principal, cuyo aviso se
+    ''' contesta antes de elegir Archivo > Salir con el ratón.</summary>
     <Fact>
-    Public Sub ArchivoSalirTerminaElPrograma()
+    Public Sub ElPrimerArranqueLlegaALaVentanaPrincipalYArchivoSalirTermina()
         Dim Carpeta As String = AppDomain.CurrentDomain.BaseDirectory
-        IO.File.WriteAllLines(IO.Path.Combine(Carpeta, ConfiguraIdiomas.RUTAINILENG), {"Español#A#C", "Inglés#O#P", "Esperanto#O#P"})
+        IO.File.Delete(IO.Path.Combine(Carpeta, ConfiguraIdiomas.RUTAINILENG))
         Dim Programa As Process = Process.Start(New ProcessStartInfo("mono", "CodPlantas.exe") With {.WorkingDirectory = Carpeta, .UseShellExecute = False})
         Try
+            Raton("search --sync --onlyvisible --name ^Continuar$ mousemove --window %1 5 5 click 1")
             Raton("search --sync --onlyvisible --name ^OK$ mousemove --window %1 5 5 click 1")
+            Assert.True(IO.File.Exists(IO.Path.Combine(Carpeta, ConfiguraIdiomas.RUTAINILENG)))
             Raton("search --sync --onlyvisible --name ""poblaciones de plantas$"" mousemove --window %1 26 10 click 1")
             Raton("search --sync --onlyvisible --name ""Menu PopUp"" mousemove --window %1 30 102 click 1")
             Assert.True(Programa.WaitForExit(10000))
@@ -105,7 +108,9 @@ Public Class Arranque
 
     Private Shared Sub Raton(ByVal Ordenes As String)
         Dim Xdotool As Process = Process.Start(New ProcessStartInfo("xdotool", Ordenes) With {.UseShellExecute = False})
-        Assert.True(Xdotool.WaitForExit(30000), Ordenes)
+        Dim Acabo As Boolean = Xdotool.WaitForExit(30000)
+        If Not Acabo Then Xdotool.Kill()
+        Assert.True(Acabo, Ordenes)
         Threading.Thread.Sleep(500)
     End Sub
 End Class

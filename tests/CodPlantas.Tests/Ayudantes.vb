@@ -65,6 +65,15 @@ Friend Module Estado
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {New MouseEventArgs(Boton, 1, X, Y, 0)})
     End Sub
 
+    ''' <summary>Escribe en la caja tecla a tecla: cada tecla llega a KeyPress y después al texto.</summary>
+    Public Sub Teclear(ByVal Caja As TextBox, ByVal Teclas As String)
+        For Each Tecla As Char In Teclas
+            Dim Evento As New KeyPressEventArgs(Tecla)
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Caja, {Evento})
+            If Tecla = ChrW(Keys.Back) Then Caja.Text = Caja.Text.Substring(0, Caja.Text.Length - 1) Else Caja.Text &= Tecla
+        Next
+    End Sub
+
     ''' <summary>Deja que el formulario atienda sus mensajes pendientes.</summary>
     Public Sub Atender(Optional ByVal Milisegundos As Integer = 100)
         Dim Fin As Date = Now.AddMilliseconds(Milisegundos)
