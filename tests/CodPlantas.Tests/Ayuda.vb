@@ -5,8 +5,7 @@ Public Class Ayuda
     Public Sub LaAyudaSeBuscaDondeLaDejaLaCompilacion()
         Estado.Reiniciar()
         Dim Ruta As String
-        Using Respuesta As New Contestador("OK"), Principal As New FrmMDI
-            Principal.Show()
+        Using Principal As FrmMDI = Estado.AbrirPrincipal()
             Principal.MnuAyu2.PerformClick()
             Ruta = Principal.Ayuda.HelpNamespace
         End Using

@@ -60,6 +60,14 @@ Friend Module Estado
         Variables.Frm = Nothing
     End Sub
 
+    ''' <summary>La ventana principal, abierta y con el aviso de la edición gratuita contestado.</summary>
+    Public Function AbrirPrincipal() As FrmMDI
+        Using Respuesta As New Contestador("OK")
+            AbrirPrincipal = New FrmMDI
+            AbrirPrincipal.Show()
+        End Using
+    End Function
+
     ''' <summary>Un clic del ratón sobre el control, en el punto dado, como lo recibe el programa.</summary>
     Public Sub Pulsar(ByVal Control As Control, ByVal X As Integer, ByVal Y As Integer, Optional ByVal Boton As MouseButtons = MouseButtons.Left)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {New MouseEventArgs(Boton, 1, X, Y, 0)})

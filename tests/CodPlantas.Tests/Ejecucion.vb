@@ -6,10 +6,7 @@ Public Class Ejecucion
 
     Public Sub New()
         Estado.Reiniciar()
-        Using Respuesta As New Contestador("OK")
-            Principal = New FrmMDI
-            Principal.Show()
-        End Using
+        Principal = Estado.AbrirPrincipal()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
