@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Contesta, desde el bucle modal del propio hilo, las ventanas modales que abre el programa: en
 ''' cada cuadro de mensaje pulsa el botón que toca ("OK", "Yes", "No") y guarda su texto; a cada

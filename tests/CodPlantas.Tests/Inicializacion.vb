@@ -38,13 +38,6 @@ Public Class Inicializacion
                End Sub
     End Function
 
-    Private Sub Pulsa(ByVal Boton As Button, ByVal Accion As Action(Of Form), ParamArray Respuestas() As String)
-        Using Respuesta As New Contestador(Respuestas)
-            Respuesta.Luego(Accion)
-            Boton.PerformClick()
-        End Using
-    End Sub
-
     Private Shared Function Cuenta(ByVal Especie As String) As Integer
         Return Variables.Plantas.Count(Function(P) P.Ident.Nombre = Especie)
     End Function
