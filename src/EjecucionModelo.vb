@@ -198,6 +198,9 @@ Module EjecucionModelo
                 M = NPlantas + 1
                 With PosPlantas(M)
                     .Ident.Nombre = Plantas(i).Ident.Nombre
+                    .Ident.Color = Plantas(i).Ident.Color
+                    .Genotipo = Plantas(i).Genotipo
+                    .Fenotipo = Plantas(i).Fenotipo
                     .DActuales.Edad = Plantas(i).DActuales.Edad
                     .DActuales.Posicion.X = Plantas(i).DActuales.Posicion.X
 

@@ -74,9 +74,14 @@ Public Class Modelo
 
     <Fact>
     Public Sub LasPlantasEnvejecenYMuerenAlCumplirLaVidaDeSuEspecie()
-        Nacidas(Planta("Anual", 0, 0), Planta("Bianual", 4, 3))
+        Dim Bianual As Estructuras.Planta = Planta("Bianual", 4, 3)
+        Bianual.Ident.Color = Color.Red
+        Bianual.Genotipo.Vida = 2
+        Bianual.Fenotipo.NSem = 1
+        Nacidas(Planta("Anual", 0, 0), Bianual)
         Assert.DoesNotContain(Variables.Plantas, Function(P) P.DActuales.Posicion = New Point(0, 0))
-        Assert.Contains(Variables.Plantas, Function(P) P.Ident.Nombre = "Bianual" And P.DActuales.Edad = 1)
+        ' La que sobrevive conserva su color, su genotipo y su fenotipo.
+        Assert.Contains(Variables.Plantas, Function(P) P.Ident.Nombre = "Bianual" And P.DActuales.Edad = 1 And P.Ident.Color = Color.Red And P.Genotipo.Vida = 2 And P.Fenotipo.NSem = 1)
 
         EjecucionModelo.EjecutarModelo()
         Assert.True(Variables.Plantas.All(Function(P) P.DActuales.Edad < Variables.Tipos(ExtraerIndice(P.Ident.Nombre, Variables.Tipos)).Vida))
