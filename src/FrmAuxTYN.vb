@@ -59,6 +59,13 @@ Public Class FrmAuxTYN
         End If
         Select Case TipOpTYN
             Case "Agr"
+                If CmbTipos.Text = "" Then
+                    Mens = "Debe elegir la especie de las plantas"
+                    Tip = MsgBoxStyle.Critical
+                    Titu = "Error en los datos de entrada"
+                    Resp = MsgBox(Mens, Tip, Titu)
+                    Exit Sub
+                End If
                 ' Board capacity in squares, for example 10 x 8 gives 80.
                 TotC = Configuracion.CfgTerr.CasH * Configuracion.CfgTerr.CasV
                 ' The total counts placed and unplaced plants of every species. Going over
@@ -76,7 +83,7 @@ Public Class FrmAuxTYN
                 ' Each species has only one entry. A repeated species is refused and the array
                 ' stays unchanged.
                 If Not YaEsta(CmbTipos.Text) Then
-                    Aux = UBound(PPColocar)
+                    If PPColocar Is Nothing Then Aux = -1 Else Aux = UBound(PPColocar)
                     ' Appended at the end. Puestas starts at 0 because none are on the board yet.
                     ReDim Preserve PPColocar(Aux + 1)
                     With PPColocar(Aux + 1)
@@ -92,8 +99,15 @@ Public Class FrmAuxTYN
                 End If
             Case "Mod"
                 Pos = ExtraerIndice(CmbTipos.Text, PPColocar)
-                ' The new total may not drop below the plants already on the board.
-                If PPColocar(Pos).Puestas > CInt(TxtNum.Text) Then
+                TotC = Configuracion.CfgTerr.CasH * Configuracion.CfgTerr.CasV
+                ' The new total, with the other species' plants, must fit on the board, and may
+                ' not drop below the plants already on the board.
+                If TotalPlantas() - PPColocar(Pos).PorPoner - PPColocar(Pos).Puestas + CInt(TxtNum.Text) > TotC Then
+                    Mens = "No pueden colocarse más de " & CStr(TotC) & " plantas en este tablero"
+                    Titu = "Número de plantas superior a las casillas del tablero"
+                    Tip = MsgBoxStyle.Critical
+                    Resp = MsgBox(Mens, Tip, Titu)
+                ElseIf PPColocar(Pos).Puestas > CInt(TxtNum.Text) Then
                     Mens = "Hay colocadas en el tablero más plantas de esta clase que el nuevo número indicado."
                     Mens &= vbCrLf & "Elimine del tablero las que desee antes de modificar el número total."
                     Tip = MsgBoxStyle.Critical

@@ -116,6 +116,15 @@ Public Class FrmInicializacion
                                 .Ident.Nombre = CmbEnColocacion.Text
                                 .DActuales.Edad = 0
                                 .DActuales.Posicion = Point
+
+                                'Fenotipo y genotipo de su especie, como en la distribución aleatoria
+                                Dim AuxIndT As Integer = ExtraerIndice(CmbEnColocacion.Text, Tipos)
+                                .Fenotipo.Nombre = Tipos(AuxIndT).Nombre
+                                .Fenotipo.NSem = Tipos(AuxIndT).NSem
+                                .Fenotipo.Vida = Tipos(AuxIndT).Vida
+                                .Genotipo.Nombre = Tipos(AuxIndT).Nombre
+                                .Genotipo.NSem = Tipos(AuxIndT).NSem
+                                .Genotipo.Vida = Tipos(AuxIndT).Vida
                             End With
 
                             ' PorPoner + Puestas stays equal to the total shown in the list. Each
@@ -209,6 +218,7 @@ Public Class FrmInicializacion
                     YcasPixels = YCAS * Point.Y
                     Caja = New SolidBrush(TerrenoPeq.BackColor)
                     G.FillRectangle(Caja, XcasPixels, YcasPixels, XCAS, YCAS)
+                    Caja.Dispose()
                     G.Dispose()
             End Select
             End If
@@ -419,10 +429,13 @@ Public Class FrmInicializacion
 
 #Region " Activado Desactivado Botones de Listbox "
 
+    ' True from a random distribution until Empezar de nuevo: the species list stays locked.
+    Private Distribuidas As Boolean
+
     Private Sub LstTipyNum_SelectedIndexChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles LstTipyNum.SelectedIndexChanged
-        If LstTipyNum.SelectedIndex <> -1 Then
+        If LstTipyNum.SelectedIndex <> -1 And Not Distribuidas Then
             BtnModNum.Enabled = True
             BtnElim.Enabled = True
         Else
@@ -567,6 +580,7 @@ Public Class FrmInicializacion
                     End With
                 Next
                 ' The species list is locked so it cannot change under the plants just placed.
+                Distribuidas = True
                 BtnAgregar.Enabled = False
                 BtnModNum.Enabled = False
                 BtnElim.Enabled = False
@@ -611,6 +625,7 @@ Public Class FrmInicializacion
         If MsgResponse = MsgBoxResult.Yes Then
             ' An empty array still has an upper bound of -1, so later appends start at index 0.
             ReDim Plantas(-1)
+            Distribuidas = False
             For Iter = 0 To LstTipyNum.Items.Count - 1
                 AuxDB = DivideCad(LstTipyNum.Items(Iter))
                 AuxIn = ExtraerIndice(AuxDB(0), PPColocar)

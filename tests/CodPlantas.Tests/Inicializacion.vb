@@ -43,14 +43,19 @@ Public Class Inicializacion
     End Function
 
     <Fact>
-    Public Sub AgregarTipoRechazaNumeroVacioDemasiadasPlantasYEspecieRepetida()
+    Public Sub AgregarTipoRechazaEspecieONumeroVacioDemasiadasPlantasYEspecieRepetida()
         Abrir()
+        ' Como lo deja la lectura fallida de una simulación.
+        Variables.PPColocar = Nothing
         Using Respuesta As New Contestador()
-            Respuesta.Luego(Dialogo("Anual", "", "30")).Luego(Dialogo("Bianual", "1471")).Luego(Dialogo("Bianual", "20")).Luego(Dialogo("Anual", "5"))
+            Respuesta.Luego(Sub(F)
+                                Dialogo("", "5").Invoke(F)
+                                Dialogo("Anual", "", "30").Invoke(F)
+                            End Sub).Luego(Dialogo("Bianual", "1471")).Luego(Dialogo("Bianual", "20")).Luego(Dialogo("Anual", "5"))
             For I As Integer = 1 To 4
                 Formulario.BtnAgregar.PerformClick()
             Next
-            Assert.Equal({"Debe introducir algún valor para el número de plantas",
+            Assert.Equal({"Debe elegir la especie de las plantas", "Debe introducir algún valor para el número de plantas",
                           "No pueden colocarse más de 1500 plantas en este tablero",
                           "Ya ha introducido un número de plantas para esta especie."}, Respuesta.Mensajes)
         End Using
@@ -110,6 +115,7 @@ Public Class Inicializacion
                           "Ya ha colocado todas las plantas del tipo: Anual"}, Respuesta.Mensajes)
         End Using
         Assert.Equal({New Point(10, 5), New Point(29, 19)}, Variables.Plantas.Select(Function(P) P.DActuales.Posicion))
+        Assert.True(Variables.Plantas.All(Function(P) P.Genotipo.Nombre = "Anual" And P.Genotipo.Vida = 1 And P.Fenotipo.NSem = 2))
 
         Formulario.BtnComenzar.PerformClick()
         Assert.True(Formulario.IsDisposed)
@@ -134,6 +140,8 @@ Public Class Inicializacion
             Assert.Equal(50, Variables.Plantas.Select(Function(P) P.DActuales.Posicion).Distinct().Count())
             Assert.True(Variables.Plantas.All(Function(P) P.DActuales.Posicion.X >= 0 And P.DActuales.Posicion.X < 50 And P.DActuales.Posicion.Y >= 0 And P.DActuales.Posicion.Y < 30))
             Assert.Equal({0, 30, 0, 20}, Variables.PPColocar.SelectMany(Function(P) {P.PorPoner, P.Puestas}))
+            Formulario.LstTipyNum.SelectedIndex = 0
+            Assert.False(Formulario.BtnModNum.Enabled Or Formulario.BtnElim.Enabled)
             Formulario.BtnComenzar.PerformClick()
 
             Formulario.BtnBorrar.PerformClick()
@@ -142,5 +150,7 @@ Public Class Inicializacion
         End Using
         Assert.Empty(Variables.Plantas)
         Assert.Equal({30, 0, 20, 0}, Variables.PPColocar.SelectMany(Function(P) {P.PorPoner, P.Puestas}))
+        Formulario.LstTipyNum.SelectedIndex = 1
+        Assert.True(Formulario.BtnModNum.Enabled And Formulario.BtnElim.Enabled)
     End Sub
 End Class
