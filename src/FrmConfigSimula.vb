@@ -120,7 +120,8 @@ Public Class FrmConfigSimula
 
     Private PaginaSel As TabPage
     ''' <summary>
-    ''' Returns the first tab page whose Visible is True, or Nothing if no page is visible.
+    ''' Returns the first tab page whose Visible is True. Before the form is shown no page is
+    ''' visible yet, and the selected page, the one that will be shown, is returned.
     ''' </summary>
     Private Function DeterminarTabPageAct() As TabPage
         Dim j As Integer
@@ -130,6 +131,7 @@ Public Class FrmConfigSimula
                 Return (Me.Organizador.TabPages(j))
             End If
         Next j
+        Return Me.Organizador.SelectedTab
     End Function
 
     Private Sub IniciaPaginas()
@@ -164,11 +166,16 @@ Public Class FrmConfigSimula
         ' Columns are limited to 1260 / cell size and rows to 720 / cell size. With 20-pixel cells
         ' that is 63 by 36; with 5-pixel cells it is 252 by 144. Every listed size divides both
         ' numbers exactly, so CInt does no rounding.
-        If CType(Me.TxtH.Text, Integer) > CInt(1260 / Me.CmbTam.Text) Then
+        If Me.TxtH.Text = "" Then
+            Mensaje = "Debe indicar el número de casillas en horizontal"
+        ElseIf CType(Me.TxtH.Text, Integer) > CInt(1260 / Me.CmbTam.Text) Then
             Mensaje = "El número de casillas en horizontal no puede ser mayor que " & CInt(1260 / Me.CmbTam.Text)
         End If
 
-        If CType(Me.TxtV.Text, Integer) > CInt(720 / Me.CmbTam.Text) Then
+        If Me.TxtV.Text = "" Then
+            If Mensaje <> "" Then Mensaje = Mensaje & vbNewLine
+            Mensaje = Mensaje & "Debe indicar el número de casillas en vertical"
+        ElseIf CType(Me.TxtV.Text, Integer) > CInt(720 / Me.CmbTam.Text) Then
             If Mensaje = "" Then
             Else
                 Mensaje = Mensaje & vbNewLine
@@ -335,9 +342,10 @@ Public Class FrmConfigSimula
     ''' <summary>
     ''' Returns the first broken rule as a message, or an empty string if the new species is valid.
     ''' The name must not be empty, and both the name and the colour must be unique among the
-    ''' existing species.
+    ''' existing species. Propia is the index of the species being modified, which may keep its
+    ''' own name and colour.
     ''' </summary>
-    Private Function VerificarNT() As String
+    Private Function VerificarNT(Optional ByVal Propia As Integer = -1) As String
         Dim J As Integer
 
         'Un tipo no puede tener nombre vacío.
@@ -348,14 +356,14 @@ Public Class FrmConfigSimula
         J = ExtraerIndice(Me.TxtNomEsp.Text, Variables.Tipos)
 
         'No pueden existir especies con el mismo nombre.
-        If J <> -1 Then
+        If J <> -1 And J <> Propia Then
             Return ("Dos especies distintas de planta no pueden tener el mismo nombre")
         End If
 
         J = ExtraerIndice(Color.FromName(DatosDefecto.DesTraducirNomColorSis(Me.CmbColor.Text)), Variables.Tipos)
 
         'Tampoco pueden existir especies con el mismo color.
-        If J <> -1 Then
+        If J <> -1 And J <> Propia Then
             Return ("Dos especies distintas de planta no deben representarse con el mismo color")
         End If
 
@@ -375,6 +383,13 @@ Public Class FrmConfigSimula
         If J = -1 Then
             Me.BtnModificar.Enabled = False
             Me.BtnEliminar.Enabled = False
+            Exit Sub
+        End If
+
+        Mensaje = VerificarNT(ExtraerIndice(Me.LstTipos.Text, Variables.Tipos))
+        If Mensaje <> "" Then
+            Titulo = "Error en los datos de la especie" : TipoBtn = CType("16", MsgBoxStyle)
+            RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
             Exit Sub
         End If
 

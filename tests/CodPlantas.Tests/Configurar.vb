@@ -15,6 +15,15 @@ Public Class Configurar
         Formulario.Dispose()
     End Sub
 
+    ''' <summary>En Windows la carga del formulario llega antes de que se vea ninguna página.</summary>
+    <Fact>
+    Public Sub ElFormularioSeCargaAntesDeMostrarse()
+        Using Oculto As New FrmConfigSimula
+            GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Oculto, {EventArgs.Empty})
+            Assert.Equal("50", Oculto.TxtH.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ElTerrenoSeGuardaYDemasiadasCasillasDejanElFormularioAbierto()
         Assert.False(Formulario.OpTab2.Enabled Or Formulario.CmbTam.Enabled)
@@ -29,6 +38,15 @@ Public Class Configurar
         End Using
         Assert.True(Formulario.Visible)
         Assert.Equal(50, Configuracion.CfgTerr.CasH)
+
+        Formulario.TxtH.Text = ""
+        Formulario.TxtV.Text = ""
+        Using Respuesta As New Contestador("OK")
+            Formulario.BtnAceptar.PerformClick()
+            Assert.Equal("Debe indicar el número de casillas en horizontal" & vbNewLine &
+                         "Debe indicar el número de casillas en vertical", Respuesta.Mensajes.Single())
+        End Using
+        Assert.True(Formulario.Visible)
 
         Formulario.TxtH.Text = "63"
         Formulario.TxtV.Text = "20"
@@ -85,9 +103,16 @@ Public Class Configurar
     Public Sub ModificarYEliminarActuanSobreLaEspecieElegida()
         Formulario.LstTipos.SelectedIndex = 1
         Assert.Equal({"Bianual", "2", "2", "Rojo"}, {Formulario.TxtNomEsp.Text, Formulario.CmbAñosV.Text, Formulario.CmbNSem.Text, Formulario.CmbColor.Text})
-        Formulario.TxtNomEsp.Text = "Perenne"
         Formulario.CmbAñosV.Text = "5"
-        Using Respuesta As New Contestador("Yes", "OK", "No", "Yes", "OK")
+        Using Respuesta As New Contestador("OK", "OK", "OK", "Yes", "OK", "No", "Yes", "OK")
+            Formulario.TxtNomEsp.Text = ""
+            Formulario.BtnModificar.PerformClick()
+            Formulario.TxtNomEsp.Text = "Anual"
+            Formulario.BtnModificar.PerformClick()
+            Formulario.TxtNomEsp.Text = "Perenne"
+            Formulario.CmbColor.Text = "Negro"
+            Formulario.BtnModificar.PerformClick()
+            Formulario.CmbColor.Text = "Rojo"
             Formulario.BtnModificar.PerformClick()
             Assert.Equal("Perenne", Variables.Tipos(1).Nombre)
             Assert.Equal(5, Variables.Tipos(1).Vida)
@@ -96,7 +121,10 @@ Public Class Configurar
             Formulario.BtnEliminar.PerformClick()
             Assert.Equal(2, Variables.Tipos.Length)
             Formulario.BtnEliminar.PerformClick()
-            Assert.Equal({"¿Desea modificar los datos de la especie Bianual?", "Modificación efectuada",
+            Assert.Equal({"El nombre de la especie no puede quedar vacío",
+                          "Dos especies distintas de planta no pueden tener el mismo nombre",
+                          "Dos especies distintas de planta no deben representarse con el mismo color",
+                          "¿Desea modificar los datos de la especie Bianual?", "Modificación efectuada",
                           "¿Desea eliminar la especie Anual?", "¿Desea eliminar la especie Anual?", "Especie eliminada"}, Respuesta.Mensajes)
         End Using
         Assert.Equal({"Perenne"}, Variables.Tipos.Select(Function(T) T.Nombre))
