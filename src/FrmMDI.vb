@@ -65,7 +65,7 @@ Public Class FrmMDI
                     If RutaLog = "" Then
                         .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                     Else
-                        .InitialDirectory = RutaLog
+                        .InitialDirectory = Path.GetDirectoryName(RutaLog)
                     End If
                     .Title = "Ruta del archivo de datos de la simulación (.dsm)"
                     If .ShowDialog = DialogResult.OK Then
@@ -86,7 +86,7 @@ Public Class FrmMDI
                     If RutaLog = "" Then
                         .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                     Else
-                        .InitialDirectory = RutaLog
+                        .InitialDirectory = Path.GetDirectoryName(RutaLog)
                     End If
                     .Title = "Ruta del archivo de datos de la simulación (.dsm)"
                     If .ShowDialog = DialogResult.OK Then
@@ -125,7 +125,7 @@ Public Class FrmMDI
                 If RutaLog = "" Then
                     .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                 Else
-                    .InitialDirectory = RutaLog
+                    .InitialDirectory = Path.GetDirectoryName(RutaLog)
                 End If
                 .Title = "Ruta del archivo de datos de especies (.des)"
                 If .ShowDialog = DialogResult.OK Then
@@ -137,6 +137,7 @@ Public Class FrmMDI
                         TipOpFEE = "Carg"
                         FormularioSec = New FrmElegirEspecies
                         FormularioSec.ShowDialog()
+                        FormularioSec.Dispose()
                     End If
                 Else
                     Exit Sub
@@ -155,7 +156,7 @@ Public Class FrmMDI
                 If RutaLog = "" Then
                     .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                 Else
-                    .InitialDirectory = RutaLog
+                    .InitialDirectory = Path.GetDirectoryName(RutaLog)
                 End If
                 .Title = "Ruta del archivo de datos de especies (.des)"
                 If .ShowDialog = DialogResult.OK Then
@@ -166,6 +167,7 @@ Public Class FrmMDI
                         TipOpFEE = "Guar"
                         FormularioSec = New FrmElegirEspecies
                         FormularioSec.ShowDialog()
+                        FormularioSec.Dispose()
                     End If
                 Else
                     Exit Sub
@@ -189,9 +191,11 @@ Public Class FrmMDI
         If SecQueLlama = MnuConf1.ToString Then
             FormularioSec = New FrmConfigSimula
             FormularioSec.ShowDialog()
+            FormularioSec.Dispose()
         ElseIf SecQueLlama = MnuConf2.ToString Then
             FormularioSec = New FrmInicializacion
             FormularioSec.ShowDialog()
+            FormularioSec.Dispose()
         End If
 
     End Sub
@@ -208,8 +212,9 @@ Public Class FrmMDI
         Dim SecQueLlama As String = sender.ToString
 
         If SecQueLlama = MnuEje1.ToString Then
-            ' A run needs at least one placed plant. With none, only the error box is shown.
-            If PPColocar.Length = 0 Then
+            ' A run needs at least one placed plant. With none, or none read from a file, only the
+            ' error box is shown.
+            If PPColocar Is Nothing OrElse PPColocar.Length = 0 Then
                 Msg = "No hay plantas colocadas. Debe definir la posición inicial del tablero antes de empezar"
                 Dim Titulo As String = "Faltan datos del estado inicial"
                 Estilo = MsgBoxStyle.Critical
@@ -232,7 +237,7 @@ Public Class FrmMDI
                 If RutaLog = "" Then
                     .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                 Else
-                    .InitialDirectory = RutaLog
+                    .InitialDirectory = Path.GetDirectoryName(RutaLog)
                 End If
                 .Title = "Ruta del archivo de registro de poblaciones (.rpb)"
                 If .ShowDialog = DialogResult.OK Then
@@ -277,9 +282,11 @@ Public Class FrmMDI
         ElseIf SecQueLLama = MnuAyu3.ToString Then
             FormularioSec = New FrmLeGusto()
             FormularioSec.ShowDialog()
+            FormularioSec.Dispose()
         ElseIf SecQueLLama = MnuAyu4.ToString Then
             FormularioSec = New AcercaDe()
             FormularioSec.ShowDialog()
+            FormularioSec.Dispose()
         End If
 
     End Sub

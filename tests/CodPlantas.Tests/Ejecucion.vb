@@ -24,7 +24,10 @@ Public Class Ejecucion
 
     <Fact>
     Public Sub SinPlantasColocadasIniciarLoAvisa()
-        Using Respuesta As New Contestador("OK", "OK")
+        Using Respuesta As New Contestador("OK", "OK", "OK")
+            Principal.MnuEje1.PerformClick()
+            ' Tampoco hay plantas cuando la lectura de una simulación ha fallado.
+            Variables.PPColocar = Nothing
             Principal.MnuEje1.PerformClick()
             Assert.Empty(Principal.MdiChildren)
 
@@ -32,6 +35,7 @@ Public Class Ejecucion
             Variables.Plantas = New Estructuras.Planta() {}
             Principal.MnuEje1.PerformClick()
             Assert.Equal({"No hay plantas colocadas. Debe definir la posición inicial del tablero antes de empezar",
+                          "No hay plantas colocadas. Debe definir la posición inicial del tablero antes de empezar",
                           "No hay ninguna planta colocada. Debe colocar al menos una de cualquier tipo para que la simulación comience"}, Respuesta.Mensajes)
         End Using
         Assert.False(Control().BtnOperaciones.Enabled)

@@ -52,15 +52,17 @@ Public Class Herramientas
     <Fact>
     Public Sub AcercaDeMuestraLogoVersionEdicionYEnlaces()
         Dim Vista As AcercaDe = Nothing
+        Dim Logo As Image = Nothing
         Using Respuesta As New Contestador()
             Respuesta.Luego(Sub(F)
                                 Vista = DirectCast(F, AcercaDe)
+                                Logo = Vista.LogoGalvilix.Image
                                 Vista.BotonCerrar.PerformClick()
                             End Sub)
             Principal.MnuAyu4.PerformClick()
         End Using
         Assert.False(Vista.Visible)
-        Assert.NotNull(Vista.LogoGalvilix.Image)
+        Assert.NotNull(Logo)
         Assert.StartsWith("Versión: ", Vista.EtVersion.Text)
         Assert.Equal("Versión gratuita", Vista.EtAutorizacion.Text)
         Dim Empresa As LinkLabel.Link = Vista.EtVinculo.Links(0)
