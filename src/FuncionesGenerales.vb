@@ -119,7 +119,8 @@ Module FuncionesGenerales
         Dim NumFinal As Double
         Dim NumN As String
 
-        Decimales = CStr(CInt(Num * 100000) / 100000)
+        ' Always five decimals, so the last digit is the fifth one and the rest keeps four.
+        Decimales = Format(CInt(Num * 100000) / 100000, "0.00000")
         General = Right(Decimales, 1)
         NumN = Left(Decimales, Len(Decimales) - 1)
 

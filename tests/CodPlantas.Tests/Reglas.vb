@@ -24,6 +24,7 @@ Public Class Reglas
         Assert.Equal(1.2346, CDbl(FuncionesGenerales.Redondea4D(1.23456)))
         Assert.Equal(66.6667, CDbl(FuncionesGenerales.Redondea4D(200 / 3)))
         Assert.Equal("25", FuncionesGenerales.Redondea4D(25))
+        Assert.Equal({"1.2346", "1.5", "5"}, {FuncionesGenerales.Redondea4Dold(1.23456), FuncionesGenerales.Redondea4Dold(1.5), FuncionesGenerales.Redondea4Dold(5)})
     End Sub
 
     ''' <summary>Las cajas de números de FrmAuxTYN y de FrmConfigSimula, tecla a tecla.</summary>
