@@ -68,11 +68,10 @@ Module EvitarLetras
                 Next I
                 sender.text = Cad2
 
+                ' Puts the caret at the end, since replacing the text would otherwise move it.
+                sender.SelectionStart = Len(sender.Text)
             End If
         End If
-
-        ' Puts the caret at the end, since replacing the text would otherwise move it.
-        sender.SelectionStart = Len(sender.Text)
     End Sub
 
 End Module

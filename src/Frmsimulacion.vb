@@ -13,6 +13,7 @@ Public Class FrmSimulacion
         ' redrawn in full on every tick.
         G = Terreno.CreateGraphics
         G.Clear(Terreno.BackColor)
+        G.Dispose()
         PintarPlantasBolas(Terreno, Estructuras.Configuracion.CfgTerr.Hor, Estructuras.Configuracion.CfgTerr.Ver, Plantas)
     End Sub
 

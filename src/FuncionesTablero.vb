@@ -51,6 +51,7 @@ Module FuncionesTablero
         Objeto.DrawLine(Pincel, 0, PB.Height, PB.Width - 1, PB.Height - 1)
 
         Objeto.Dispose()
+        Pincel.Dispose()
     End Sub
     ''' <summary>
     ''' Each plant fills its whole cell at column * XCas, row * YCas. Its name must exist in Tipos,
@@ -70,9 +71,11 @@ Module FuncionesTablero
                 CoorPlantY = YCas * Pl(I).DActuales.Posicion.Y
                 Col = New System.Drawing.SolidBrush(Tipos(ExtraerIndice(Pl(I).Ident.Nombre, Tipos)).Color)
                 Objeto.FillRectangle(Col, CoorPlantX, CoorPlantY, XCas, YCas)
+                Col.Dispose()
             Next
         End If
         Objeto.Dispose()
+        Pincel.Dispose()
     End Sub
     ''' <summary>
     ''' Returns the first plant on Cas, or "" if none. Plantas must not be Nothing, because UBound
@@ -106,8 +109,10 @@ Module FuncionesTablero
                 CoorPlantY = YCas * Pl(I).DActuales.Posicion.Y
                 Col = New System.Drawing.SolidBrush(Tipos(ExtraerIndice(Pl(I).Ident.Nombre, Tipos)).Color)
                 Objeto.FillEllipse(Col, CoorPlantX, CoorPlantY, XCas - 1, YCas - 1)
+                Col.Dispose()
             Next
         End If
         Objeto.Dispose()
+        Pincel.Dispose()
     End Sub
 End Module
