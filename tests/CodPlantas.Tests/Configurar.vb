@@ -29,24 +29,22 @@ Public Class Configurar
         Assert.False(Formulario.OpTab2.Enabled Or Formulario.CmbTam.Enabled)
         Assert.Equal({"50", "30", "Máx. 63", "Máx. 36"}, {Formulario.TxtH.Text, Formulario.TxtV.Text, Formulario.EtMaxHor.Text, Formulario.EtMaxVer.Text})
 
-        Formulario.TxtH.Text = "64"
-        Formulario.TxtV.Text = "37"
-        Using Respuesta As New Contestador("OK")
+        Using Respuesta As New Contestador("OK", "OK")
+            Formulario.TxtH.Text = "64"
+            Formulario.TxtV.Text = "37"
             Formulario.BtnAceptar.PerformClick()
-            Assert.Equal("El número de casillas en horizontal no puede ser mayor que 63" & vbNewLine &
-                         "El número de casillas en vertical no puede ser mayor que 36", Respuesta.Mensajes.Single())
-        End Using
-        Assert.True(Formulario.Visible)
-        Assert.Equal(50, Configuracion.CfgTerr.CasH)
+            Assert.True(Formulario.Visible)
+            Assert.Equal(50, Configuracion.CfgTerr.CasH)
 
-        Formulario.TxtH.Text = ""
-        Formulario.TxtV.Text = ""
-        Using Respuesta As New Contestador("OK")
+            Formulario.TxtH.Text = ""
+            Formulario.TxtV.Text = ""
             Formulario.BtnAceptar.PerformClick()
-            Assert.Equal("Debe indicar el número de casillas en horizontal" & vbNewLine &
-                         "Debe indicar el número de casillas en vertical", Respuesta.Mensajes.Single())
+            Assert.True(Formulario.Visible)
+            Assert.Equal({"El número de casillas en horizontal no puede ser mayor que 63" & vbNewLine &
+                          "El número de casillas en vertical no puede ser mayor que 36",
+                          "Debe indicar el número de casillas en horizontal" & vbNewLine &
+                          "Debe indicar el número de casillas en vertical"}, Respuesta.Mensajes)
         End Using
-        Assert.True(Formulario.Visible)
 
         Formulario.TxtH.Text = "63"
         Formulario.TxtV.Text = "20"
