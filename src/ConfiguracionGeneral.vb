@@ -9,26 +9,25 @@ Module ConfiguracionGeneral
 
         With Configuracion.CfgTerr
             ' The default grid is 50 by 30 cells.
-            .CasH = 50
-            .CasV = 30
+            .CasH = CASHDEF
+            .CasV = CASVDEF
             ' Must match a Case in EjecutarModelo exactly. Any other value makes plants produce no
             ' seeds.
-            .OpBordes = "Cerrado"
-            .Hor = 20
-            .Ver = 20
+            .OpBordes = CERRADO
+            .Hor = THOR
+            .Ver = TVER
             'Las casillas inicialmente serán de 20 x 20
         End With
 
         With CfgProg.CfgGeneral
             .Version = "gratuita"
-            ' Matches the ESPAÑOL constant used in the language list.
-            .Idioma = "Español"
+            .Idioma = ESPAÑOL
         End With
 
         With CfgProg.CfgMutac
             .Activadas = 0
 
-            .TipoMut = "Por número de nacimientos"
+            .TipoMut = MUTAC_NUMERO
 
             .NumMut = 10000
             .Pletales = 50

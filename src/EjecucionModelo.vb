@@ -41,7 +41,7 @@ Module EjecucionModelo
             ReDim vC(-1)
             'Primeramente establecemos que casillas van a ser las semilla potenciales 
             Select Case Configuracion.CfgTerr.OpBordes
-                Case "Cerrado" 'En este caso hay que contemplar unas reglas especiales
+                Case CERRADO 'En este caso hay que contemplar unas reglas especiales
                     'Vemos donde está la planta
                     Pos = PosicPlanta(Plantas(i).DActuales.Posicion.X, Plantas(i).DActuales.Posicion.Y)
                     'Vemos las casillas habilitadas
@@ -80,7 +80,7 @@ Module EjecucionModelo
                         PosPuntosSem(L) = PuntoSemilla(vC(L), Plantas(i).DActuales.Posicion.X, _
                                                        Plantas(i).DActuales.Posicion.Y)
                     Next
-                Case "Toroidal" 'En este caso no hay limitaciones, es muy fácil
+                Case TOROIDAL 'En este caso no hay limitaciones, es muy fácil
                     'Vemos donde está la planta
                     Pos = PosicPlanta(Plantas(i).DActuales.Posicion.X, Plantas(i).DActuales.Posicion.Y)
                     'Vemos las casillas habilitadas, en el caso toroidal hay 8

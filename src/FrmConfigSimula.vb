@@ -11,8 +11,8 @@ Public Class FrmConfigSimula
         ' The defaults of 50 by 30 apply only when both counts are zero. If just one is zero, the
         ' stored values are used as they are.
         If Estructuras.Configuracion.CfgTerr.CasH = 0 And Estructuras.Configuracion.CfgTerr.CasV = 0 Then
-            Me.TxtH.Text = 50
-            Me.TxtV.Text = 30
+            Me.TxtH.Text = CASHDEF
+            Me.TxtV.Text = CASVDEF
         Else
             Me.TxtH.Text = Estructuras.Configuracion.CfgTerr.CasH
             Me.TxtV.Text = Estructuras.Configuracion.CfgTerr.CasV
@@ -22,9 +22,9 @@ Public Class FrmConfigSimula
             ' An empty value changes nothing, so the designer's default OpTab1 (closed edges)
             ' stays checked.
             Case Is = ""
-            Case Is = "Cerrado"
+            Case Is = CERRADO
                 Me.OpTab1.Checked = True
-            Case Is = "Toroidal"
+            Case Is = TOROIDAL
                 Me.OpTab2.Checked = True
         End Select
 
@@ -55,23 +55,23 @@ Public Class FrmConfigSimula
         End If
 
         ' Hor and Ver must be nonzero here. The zero check above only covers CasH and CasV.
-        Me.EtMaxHor.Text = "Máx. " & CInt(1260 / Estructuras.Configuracion.CfgTerr.Hor)
-        Me.EtMaxVer.Text = "Máx. " & CInt(720 / Estructuras.Configuracion.CfgTerr.Ver)
+        Me.EtMaxHor.Text = "Máx. " & CInt(TMAXH / Estructuras.Configuracion.CfgTerr.Hor)
+        Me.EtMaxVer.Text = "Máx. " & CInt(TMAXV / Estructuras.Configuracion.CfgTerr.Ver)
 
         With Me.CmbAñosV
             .Items.Clear()
-            For i = 1 To 10
+            For i = MINAÑOS To MAXAÑOS
                 .Items.Add(CStr(i))
             Next i
-            .Text = 1
+            .Text = MINAÑOS
         End With
 
         With Me.CmbNSem
             .Items.Clear()
-            For i = 1 To 8
+            For i = MINSEM To MAXSEM
                 .Items.Add(CStr(i))
             Next i
-            .Text = 1
+            .Text = MINSEM
         End With
 
         With Me.CmbColor
@@ -98,7 +98,7 @@ Public Class FrmConfigSimula
 
         ' Only this exact string selects the births option; any other value, empty included,
         ' selects the percentage option.
-        If Variables.CfgProg.CfgMutac.TipoMut = "Por número de nacimientos" Then
+        If Variables.CfgProg.CfgMutac.TipoMut = MUTAC_NUMERO Then
             Me.OptNacimientos.Checked = True
         Else
             Me.OptPorcentaje.Checked = True
@@ -158,9 +158,9 @@ Public Class FrmConfigSimula
         ' The edge mode is stored before the size checks run. If a check fails and the form stays
         ' open, the edge choice has already been saved.
         If Me.OpTab1.Checked = True Then
-            Estructuras.Configuracion.CfgTerr.OpBordes = "Cerrado"
+            Estructuras.Configuracion.CfgTerr.OpBordes = CERRADO
         Else
-            Estructuras.Configuracion.CfgTerr.OpBordes = "Toroidal"
+            Estructuras.Configuracion.CfgTerr.OpBordes = TOROIDAL
         End If
 
         ' Columns are limited to 1260 / cell size and rows to 720 / cell size. With 20-pixel cells
@@ -168,19 +168,19 @@ Public Class FrmConfigSimula
         ' numbers exactly, so CInt does no rounding.
         If Me.TxtH.Text = "" Then
             Mensaje = "Debe indicar el número de casillas en horizontal"
-        ElseIf CType(Me.TxtH.Text, Integer) > CInt(1260 / Me.CmbTam.Text) Then
-            Mensaje = "El número de casillas en horizontal no puede ser mayor que " & CInt(1260 / Me.CmbTam.Text)
+        ElseIf CType(Me.TxtH.Text, Integer) > CInt(TMAXH / Me.CmbTam.Text) Then
+            Mensaje = "El número de casillas en horizontal no puede ser mayor que " & CInt(TMAXH / Me.CmbTam.Text)
         End If
 
         If Me.TxtV.Text = "" Then
             If Mensaje <> "" Then Mensaje = Mensaje & vbNewLine
             Mensaje = Mensaje & "Debe indicar el número de casillas en vertical"
-        ElseIf CType(Me.TxtV.Text, Integer) > CInt(720 / Me.CmbTam.Text) Then
+        ElseIf CType(Me.TxtV.Text, Integer) > CInt(TMAXV / Me.CmbTam.Text) Then
             If Mensaje = "" Then
             Else
                 Mensaje = Mensaje & vbNewLine
             End If
-            Mensaje = Mensaje & "El número de casillas en vertical no puede ser mayor que " & CInt(720 / Me.CmbTam.Text)
+            Mensaje = Mensaje & "El número de casillas en vertical no puede ser mayor que " & CInt(TMAXV / Me.CmbTam.Text)
         End If
 
         If Mensaje = "" Then
@@ -213,8 +213,8 @@ Public Class FrmConfigSimula
         ' An empty selection is skipped so that no division by an empty string is attempted.
         If Me.CmbTam.Text = "" Then
         Else
-            Me.EtMaxHor.Text = "Máx. " & CInt(1260 / Me.CmbTam.Text)
-            Me.EtMaxVer.Text = "Máx. " & CInt(720 / Me.CmbTam.Text)
+            Me.EtMaxHor.Text = "Máx. " & CInt(TMAXH / Me.CmbTam.Text)
+            Me.EtMaxVer.Text = "Máx. " & CInt(TMAXV / Me.CmbTam.Text)
         End If
     End Sub
 
@@ -281,8 +281,8 @@ Public Class FrmConfigSimula
 
         'ALGORITMO DE COMPROBACIÓN DE LA ESPECIE NUEVA.
 
-        If UBound(Variables.Tipos) >= 7 Then
-            Mensaje = "Sólo pueden definirse hasta " & 8 & " especies de plantas."
+        If UBound(Variables.Tipos) >= NTIPMAX - 1 Then
+            Mensaje = "Sólo pueden definirse hasta " & NTIPMAX & " especies de plantas."
             Titulo = "Superado el límite" : TipoBtn = CType("16", MsgBoxStyle)
             RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
             If RetMen = MsgBoxResult.Ok Then
