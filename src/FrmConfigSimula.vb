@@ -150,8 +150,7 @@ Public Class FrmConfigSimula
         Dim TipoBtn As Integer
         Dim Titulo As String
 
-        ' 16 is MsgBoxStyle.Critical, which shows an OK button only.
-        TipoBtn = 16
+        TipoBtn = MsgBoxStyle.Critical
         Dim Mensaje As String
 
         Mensaje = ""
@@ -189,7 +188,7 @@ Public Class FrmConfigSimula
             Estructuras.Configuracion.CfgTerr.Hor = Me.CmbTam.Text : Estructuras.Configuracion.CfgTerr.Ver = Me.CmbTam.Text
             Me.Close()
         Else
-            MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+            MsgBox(Mensaje, TipoBtn, Titulo)
         End If
     End Sub
 
@@ -283,8 +282,8 @@ Public Class FrmConfigSimula
 
         If UBound(Variables.Tipos) >= NTIPMAX - 1 Then
             Mensaje = "Sólo pueden definirse hasta " & NTIPMAX & " especies de plantas."
-            Titulo = "Superado el límite" : TipoBtn = CType("16", MsgBoxStyle)
-            RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+            Titulo = "Superado el límite" : TipoBtn = MsgBoxStyle.Critical
+            RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
             If RetMen = MsgBoxResult.Ok Then
                 Me.BtnAgregar.Enabled = False
                 Exit Sub
@@ -329,8 +328,8 @@ Public Class FrmConfigSimula
                     Me.CmbColor.Enabled = False
                 Else
                     Mensaje = MensajeNT
-                    Titulo = "Error en los datos de la nueva especie" : TipoBtn = CType("16", MsgBoxStyle)
-                    RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+                    Titulo = "Error en los datos de la nueva especie" : TipoBtn = MsgBoxStyle.Critical
+                    RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
                     If RetMen = MsgBoxResult.Ok Then
                     End If
                     Exit Sub
@@ -388,15 +387,14 @@ Public Class FrmConfigSimula
 
         Mensaje = VerificarNT(ExtraerIndice(Me.LstTipos.Text, Variables.Tipos))
         If Mensaje <> "" Then
-            Titulo = "Error en los datos de la especie" : TipoBtn = CType("16", MsgBoxStyle)
-            RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+            Titulo = "Error en los datos de la especie" : TipoBtn = MsgBoxStyle.Critical
+            RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
             Exit Sub
         End If
 
         Mensaje = "¿Desea modificar los datos de la especie " & Me.LstTipos.Text & "?"
-        ' 52 is YesNo (4) plus Exclamation (48), so the answer is either Yes or No.
-        Titulo = "Confirmación" : TipoBtn = CType("52", MsgBoxStyle)
-        RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+        Titulo = "Confirmación" : TipoBtn = MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation
+        RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
         If RetMen = MsgBoxResult.Yes Then
             ' The lookup uses the name still shown in the list, which is the name before this
             ' edit. It has to happen before Nombre is overwritten.
@@ -406,8 +404,8 @@ Public Class FrmConfigSimula
             Variables.Tipos(J).NSem = CType(Me.CmbNSem.Text, Integer)
             Variables.Tipos(J).Color = Color.FromName(DatosDefecto.DesTraducirNomColorSis(Me.CmbColor.Text))
             Call LlenarListaTipos()
-            Mensaje = "Modificación efectuada" : TipoBtn = CType("64", MsgBoxStyle)
-            RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+            Mensaje = "Modificación efectuada" : TipoBtn = MsgBoxStyle.Information
+            RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
         End If
     End Sub
 
@@ -425,8 +423,8 @@ Public Class FrmConfigSimula
         End If
 
         Mensaje = "¿Desea eliminar la especie " & Me.LstTipos.Text & "?"
-        Titulo = "Confirmación" : TipoBtn = CType("52", MsgBoxStyle)
-        RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+        Titulo = "Confirmación" : TipoBtn = MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation
+        RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
 
         If RetMen <> MsgBoxResult.Yes Then
             Exit Sub
@@ -447,9 +445,9 @@ Public Class FrmConfigSimula
 
         Call LlenarListaTipos()
 
-        Mensaje = "Especie eliminada" : TipoBtn = CType("64", MsgBoxStyle)
+        Mensaje = "Especie eliminada" : TipoBtn = MsgBoxStyle.Information
         ' Titulo still holds the title from the confirmation box.
-        RetMen = MsgBox(Mensaje, CType(TipoBtn, MsgBoxStyle), Titulo)
+        RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
         If RetMen = MsgBoxResult.Ok Then
             ' At most seven species remain now, so adding is allowed again.
             Me.BtnAgregar.Enabled = True

@@ -105,12 +105,11 @@ Partial Public Class FrmControlSimulacion
 
             txt = "No hay ninguna planta colocada. Debe colocar al menos una de cualquier tipo para que la simulación comience"
             Tit = "No hay plantas iniciales"
-            ' 16 shows the critical icon with an OK button only; a return of 1 means OK.
-            Estilo = 16
+            Estilo = MsgBoxStyle.Critical
             Resp = MsgBox(txt, Estilo, Tit)
 
             ' Disabling both controls marks the no-plants case, which the close button checks.
-            If Resp = 1 Then
+            If Resp = MsgBoxResult.Ok Then
                 CmbIntervalo.Enabled = False
                 BtnOperaciones.Text = "Iniciar"
                 BtnOperaciones.Enabled = False
@@ -204,10 +203,10 @@ Partial Public Class FrmControlSimulacion
                 Else
                     txt = "Debe indicar un intervalo de tiempo entre años de la simulación"
                     Tit = "Falta un dato"
-                    Estilo = 16
+                    Estilo = MsgBoxStyle.Critical
                     Resp = MsgBox(txt, Estilo, Tit)
 
-                    If Resp = 1 Then
+                    If Resp = MsgBoxResult.Ok Then
                         Exit Sub
                     End If
                 End If
@@ -238,15 +237,14 @@ Partial Public Class FrmControlSimulacion
         End If
 
         Tit = "Fin de la simulación"
-        ' 52 is the exclamation icon plus Yes/No buttons; a return of 6 means Yes.
-        Estilo = 52
+        Estilo = MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation
         If Tempor.Enabled Then
             txt = "La simulación está en marcha. ¿Desea interrumpirla y perder todos los datos?"
         Else
             txt = "Todos los datos se perderán. ¿Desea finalizar la simulación?"
         End If
         Resp = MsgBox(txt, Estilo, Tit)
-        If Resp = 6 Then
+        If Resp = MsgBoxResult.Yes Then
             If ChkMostrar.Checked AndAlso Not Frm Is Nothing Then
                 Frm.Close()
                 Frm = Nothing

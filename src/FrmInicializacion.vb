@@ -159,7 +159,7 @@ Public Class FrmInicializacion
                     Point = CalcularCoorTablero(e.X, e.Y, TerrenoPeq.Width, TerrenoPeq.Height, XCAS, YCAS)
                     '*******************
                     'Si la casilla está libre no hay planta para quitar
-                    If CasOcupada(Point, Plantas) = 0 Then
+                    If CasOcupada(Point, Plantas) = False Then
                         Msg = "La casilla está libre. No puede quitar una planta de donde no la hay."
                         Caption = "Operación cancelada"
                         Msgstyle = MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly
