@@ -28,10 +28,8 @@ Module EjecucionModelo
         Dim PosPlantas() As Estructuras.Planta
         Dim Pos As String
         Dim Existe As Boolean, Ocupada As Boolean
-        Dim d As Integer
         Dim F As Integer, G As Integer
-        Dim M As Integer
-        Dim N As Integer, O As Integer
+        Dim N As Integer
 
         For i = 0 To UBound(Plantas)
             'Sacamos el tipo de la planta
@@ -156,8 +154,7 @@ Module EjecucionModelo
                     ReDim Preserve Semillas(NPlantas + 1)
                     ' The new seed goes at the end of the array. Its phenotype is only set when it
                     ' turns into a plant.
-                    d = NPlantas + 1
-                    With Semillas(d)
+                    With Semillas(NPlantas + 1)
 
                         .Ident.Nombre = Plantas(i).Ident.Nombre
                         .Ident.Color = Plantas(i).Ident.Color
@@ -195,8 +192,7 @@ Module EjecucionModelo
                 End If
                 ReDim Preserve PosPlantas(NPlantas + 1)
 
-                M = NPlantas + 1
-                With PosPlantas(M)
+                With PosPlantas(NPlantas + 1)
                     .Ident.Nombre = Plantas(i).Ident.Nombre
                     .Ident.Color = Plantas(i).Ident.Color
                     .Genotipo = Plantas(i).Genotipo
@@ -233,8 +229,7 @@ Module EjecucionModelo
             If Existe = False Then
                 N = UBound(Plantas)
                 ReDim Preserve Plantas(N + 1)
-                O = N + 1
-                With Plantas(O)
+                With Plantas(N + 1)
                     .Ident.Nombre = Semillas(i).Ident.Nombre
                     .Ident.Color = Semillas(i).Ident.Color
                     .DActuales.Edad = 0

@@ -37,15 +37,9 @@ Partial Public Class FrmControlSimulacion
             End With
             ' The designer's single row of labels is only a layout model. It is disposed and
             ' rebuilt below as one row per type.
-            With EtPorc
-                .Dispose()
-            End With
-            With EtNombre
-                .Dispose()
-            End With
-            With NumPl
-                .Dispose()
-            End With
+            EtPorc.Dispose()
+            EtNombre.Dispose()
+            NumPl.Dispose()
 
             ' UBound gives the last index, so there are NumColoc + 1 types. The designer already
             ' holds one row, so the window grows 32 px per extra type; three types give UBound 2

@@ -359,7 +359,6 @@ Public Class FrmInicializacion
         PosiItem(0) = CInt(TotalAncho * 0.67)
         PosiItem(1) = CInt(TotalAncho * 0.33)
 
-        Dim RectDest As RectangleF
         Dim AuxItemNueva(1) As String
         ' Index -1 arrives when there is no item to draw. Nothing is painted then.
         If e.Index <> -1 Then
@@ -375,9 +374,8 @@ Public Class FrmInicializacion
                 End If
                 Dim Ancho As Integer = PosiItem(ColumNum)
                 DimxColum = New RectangleF(OWidth, e.Bounds.Y, Ancho, e.Bounds.Height)
-                RectDest = DimxColum
                 FormatoTexto.Alignment = StringAlignment.Near
-                e.Graphics.DrawString(AuxItemNueva(ColumNum), e.Font, ForeColorFont, RectDest, FormatoTexto)
+                e.Graphics.DrawString(AuxItemNueva(ColumNum), e.Font, ForeColorFont, DimxColum, FormatoTexto)
             Next ColumNum
             e.DrawFocusRectangle()
         End If
@@ -406,10 +404,8 @@ Public Class FrmInicializacion
         IndicPP = ExtraerIndice(CmbEnColocacion.Items(CmbEnColocacion.SelectedIndex), PPColocar)
 
         If IndicPP <> -1 Then
-            With PPColocar(IndicPP)
-                EtColocadas.Text = "Colocadas: " & PPColocar(IndicPP).Puestas
-                EtFaltan.Text = "Por colocar: " & PPColocar(IndicPP).PorPoner
-            End With
+            EtColocadas.Text = "Colocadas: " & PPColocar(IndicPP).Puestas
+            EtFaltan.Text = "Por colocar: " & PPColocar(IndicPP).PorPoner
         Else
             Dim Msg As String
             Msg = "No hay plantas que colocar"
@@ -570,7 +566,6 @@ Public Class FrmInicializacion
 
                 For Iter = 0 To LstTipyNum.Items.Count - 1
                     AuxDB = DivideCad(LstTipyNum.Items(Iter))
-                    AuxIndPP = ExtraerIndice(AuxDB(0), PPColocar)
                     ' PPColocar(Iter) is the same species as list row Iter, because the list is
                     ' built in PPColocar order.
                     With PPColocar(Iter)
@@ -613,7 +608,6 @@ Public Class FrmInicializacion
     Private Sub BtnBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBorrar.Click
         Dim Msg As String
         Dim AuxDB() As String
-        Dim AuxIn As Integer
         Dim Iter As Integer
         Dim Caption As String
         Dim MsgResponse As Integer
@@ -628,7 +622,6 @@ Public Class FrmInicializacion
             Distribuidas = False
             For Iter = 0 To LstTipyNum.Items.Count - 1
                 AuxDB = DivideCad(LstTipyNum.Items(Iter))
-                AuxIn = ExtraerIndice(AuxDB(0), PPColocar)
                 With PPColocar(Iter)
                     ' Every species goes back to having its full total left to place.
                     .PorPoner = CInt(AuxDB(1))

@@ -185,7 +185,7 @@ Public Class FrmMDI
     ''' </summary>
     Private Sub MnuConfig(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                                             Handles MnuConf1.Click, MnuConf2.Click
-        Dim FormularioSec As New Form
+        Dim FormularioSec As Form
         Dim SecQueLlama As String = sender.ToString
 
         If SecQueLlama = MnuConf1.ToString Then
@@ -208,7 +208,7 @@ Public Class FrmMDI
         Dim Msg As String
         Dim Estilo As Integer
         Dim Boton As Integer
-        Dim FormularioSec As New Form
+        Dim FormularioSec As Form
         Dim SecQueLlama As String = sender.ToString
 
         If SecQueLlama = MnuEje1.ToString Then
@@ -253,7 +253,7 @@ Public Class FrmMDI
 
     Private Sub MnuHerramientas(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                                             Handles MnuHerr1.Click
-        Dim FormularioSec As New Form
+        Dim FormularioSec As Form
         Dim SecQueLlama As String = sender.ToString
 
 
@@ -268,7 +268,7 @@ Public Class FrmMDI
 
     Private Sub MnuAyuda(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles MnuAyu1.Click, MnuAyu2.Click, MnuAyu3.Click, MnuAyu4.Click
-        Dim FormularioSec As New Form
+        Dim FormularioSec As Form
         Dim SecQueLLama As String = sender.ToString
 
 

@@ -4,13 +4,11 @@
 ''' </summary>
 Public Class FrmLeGusto
     Private Sub FrmLeGusto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Str As String
         Dim Enlaces As String
         Dim EnlaceOficial As String
 
         ' Dirección del enlace
         Enlaces = "http://www.softwarehouse.example/siveace/index.php?var=registrar.htm"
-        Str = Enlaces
         ' Sponsoring and registering share one address, stored as LinkData for the click handlers
         ' to read back.
         EtPatro.Links.Add(0, Len(Enlaces), Enlaces)

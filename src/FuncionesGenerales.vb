@@ -41,12 +41,11 @@ Module FuncionesGenerales
         End If
     End Function
     Public Function ExtraerIndice(ByVal Pos As Point, ByVal Mat() As Estructuras.Semilla) As Integer
-        Dim i As Integer, cont As Integer
+        Dim cont As Integer
 
         If Mat Is Nothing = False Then
             For cont = 0 To UBound(Mat)
-                i = cont
-                If Mat(i).DActuales.Posicion.X = Pos.X And Mat(i).DActuales.Posicion.Y = Pos.Y Then
+                If Mat(cont).DActuales.Posicion.X = Pos.X And Mat(cont).DActuales.Posicion.Y = Pos.Y Then
                     Return cont
                 End If
             Next
@@ -79,12 +78,11 @@ Module FuncionesGenerales
     ''' False when Mat is Nothing or no plant is on Cas.
     ''' </summary>
     Public Function CasOcupada(ByVal Cas As System.Drawing.Point, ByVal Mat() As Estructuras.Planta) As Boolean
-        Dim i As Integer, cont As Integer
+        Dim cont As Integer
 
         If Mat Is Nothing = False Then
             For cont = 0 To UBound(Mat)
-                i = cont
-                If Mat(i).DActuales.Posicion.X = Cas.X And Mat(i).DActuales.Posicion.Y = Cas.Y Then
+                If Mat(cont).DActuales.Posicion.X = Cas.X And Mat(cont).DActuales.Posicion.Y = Cas.Y Then
                     Return True
                 End If
             Next
@@ -93,12 +91,11 @@ Module FuncionesGenerales
         Return False
     End Function
     Public Function CasOcupada(ByVal Cas As System.Drawing.Point, ByVal Mat() As Estructuras.Semilla) As Boolean
-        Dim i As Integer, cont As Integer
+        Dim cont As Integer
 
         If Mat Is Nothing = False Then
             For cont = 0 To UBound(Mat)
-                i = cont
-                If Mat(i).DActuales.Posicion.X = Cas.X And Mat(i).DActuales.Posicion.Y = Cas.Y Then
+                If Mat(cont).DActuales.Posicion.X = Cas.X And Mat(cont).DActuales.Posicion.Y = Cas.Y Then
                     Return True
                 End If
             Next
@@ -138,6 +135,6 @@ Module FuncionesGenerales
     ''' current culture's decimal separator.
     ''' </summary>
     Public Function Redondea4D(ByVal Num As Double) As String
-        Redondea4D = CDbl(CInt(Num * 10000) / 10000)
+        Redondea4D = CInt(Num * 10000) / 10000
     End Function
 End Module

@@ -1,7 +1,6 @@
 Module ModMain
     <STAThread()> _
     Public Sub main()
-        Dim I As Boolean
         Dim frmCarga As New FrmCargando
         Dim Mdi As New FrmMDI
         Dim frmGenIdi As New FrmElegirIdiomas
@@ -11,7 +10,7 @@ Module ModMain
         ' Dir returns "" when the file is absent, so this block runs only when Idiomas.ini is
         ' missing.
         If Dir(Application.StartupPath & "\Idiomas.ini") = "" Then
-            I = GenerarINIIdiomas()
+            GenerarINIIdiomas()
             frmGenIdi.Text = "Configuración inicial del idioma"
             frmGenIdi.ShowDialog()
         End If
