@@ -1,8 +1,8 @@
 Public Class FrmSimulacion
 
     Private Sub FrmSimulacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Height = Estructuras.Configuracion.CfgTerr.CasV * Estructuras.Configuracion.CfgTerr.Hor + 48
-        Width = Estructuras.Configuracion.CfgTerr.CasH * Estructuras.Configuracion.CfgTerr.Ver + 24
+        Height = Estructuras.Configuracion.CfgTerr.CasV * Estructuras.Configuracion.CfgTerr.Ver + 48
+        Width = Estructuras.Configuracion.CfgTerr.CasH * Estructuras.Configuracion.CfgTerr.Hor + 24
 
     End Sub
 
