@@ -1,7 +1,7 @@
 Public Class FrmCargandoIdiomas
     Private Descargar As Boolean
 
-    Private Sub FrmCargando_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmCargandoIdiomas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EtVersion.Text = "Versión: " + System.Reflection.AssemblyName.GetAssemblyName(System.Windows.Forms.Application.ExecutablePath). _
             Version.ToString()
         Descargar = False

@@ -44,9 +44,8 @@ Public Class FrmConfigSimula
             .Items.Add("20")
             .Items.Add("30")
             .DropDownStyle = ComboBoxStyle.DropDownList
-            ' Setting Text selects the matching item, which raises SelectedIndexChanged and so
-            ' CmbTam_TextChanged. Because the style is DropDownList, only the listed sizes 5 to 30
-            ' can be chosen.
+            ' Setting Text selects the matching item, which raises CmbTam_SelectedIndexChanged.
+            ' Because the style is DropDownList, only the listed sizes 5 to 30 can be chosen.
             .Text = Estructuras.Configuracion.CfgTerr.Hor
         End With
 
@@ -208,7 +207,7 @@ Public Class FrmConfigSimula
         Call ElimCarFech(sender, e)
     End Sub
 
-    Private Sub CmbTam_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTam.SelectedIndexChanged
+    Private Sub CmbTam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTam.SelectedIndexChanged
         ' An empty selection is skipped so that no division by an empty string is attempted.
         If Me.CmbTam.Text = "" Then
         Else

@@ -269,21 +269,21 @@ Public Class FrmMDI
     Private Sub MnuAyuda(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles MnuAyu1.Click, MnuAyu2.Click, MnuAyu3.Click, MnuAyu4.Click
         Dim FormularioSec As Form
-        Dim SecQueLLama As String = sender.ToString
+        Dim SecQueLlama As String = sender.ToString
 
 
-        If SecQueLLama = MnuAyu1.ToString Then
+        If SecQueLlama = MnuAyu1.ToString Then
             ' The help file is expected in the application's startup folder under this exact name.
             Ayuda.HelpNamespace = Application.StartupPath & "\AyuPlantas.chm"
             Help.ShowHelp(Me, Ayuda.HelpNamespace, HelpNavigator.TableOfContents)
-        ElseIf SecQueLLama = MnuAyu2.ToString Then
+        ElseIf SecQueLlama = MnuAyu2.ToString Then
             Ayuda.HelpNamespace = Application.StartupPath & "\AyuPlantas.chm"
             Help.ShowHelp(Me, Ayuda.HelpNamespace, HelpNavigator.Index)
-        ElseIf SecQueLLama = MnuAyu3.ToString Then
+        ElseIf SecQueLlama = MnuAyu3.ToString Then
             FormularioSec = New FrmLeGusto()
             FormularioSec.ShowDialog()
             FormularioSec.Dispose()
-        ElseIf SecQueLLama = MnuAyu4.ToString Then
+        ElseIf SecQueLlama = MnuAyu4.ToString Then
             FormularioSec = New AcercaDe()
             FormularioSec.ShowDialog()
             FormularioSec.Dispose()
