@@ -174,10 +174,7 @@ Public Class FrmConfigSimula
             If Mensaje <> "" Then Mensaje = Mensaje & vbNewLine
             Mensaje = Mensaje & "Debe indicar el número de casillas en vertical"
         ElseIf CType(Me.TxtV.Text, Integer) > CInt(TMAXV / Me.CmbTam.Text) Then
-            If Mensaje = "" Then
-            Else
-                Mensaje = Mensaje & vbNewLine
-            End If
+            If Mensaje <> "" Then Mensaje = Mensaje & vbNewLine
             Mensaje = Mensaje & "El número de casillas en vertical no puede ser mayor que " & CInt(TMAXV / Me.CmbTam.Text)
         End If
 
@@ -209,8 +206,7 @@ Public Class FrmConfigSimula
 
     Private Sub CmbTam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTam.SelectedIndexChanged
         ' An empty selection is skipped so that no division by an empty string is attempted.
-        If Me.CmbTam.Text = "" Then
-        Else
+        If Me.CmbTam.Text <> "" Then
             Me.EtMaxHor.Text = "Máx. " & CInt(TMAXH / Me.CmbTam.Text)
             Me.EtMaxVer.Text = "Máx. " & CInt(TMAXV / Me.CmbTam.Text)
         End If
@@ -329,8 +325,6 @@ Public Class FrmConfigSimula
                     Mensaje = MensajeNT
                     Titulo = "Error en los datos de la nueva especie" : TipoBtn = MsgBoxStyle.Critical
                     RetMen = MsgBox(Mensaje, TipoBtn, Titulo)
-                    If RetMen = MsgBoxResult.Ok Then
-                    End If
                     Exit Sub
                 End If
 

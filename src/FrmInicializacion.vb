@@ -141,9 +141,6 @@ Public Class FrmInicializacion
                             Caption = "Colocación del tipo finalizada"
                             Msgstyle = MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly
                             MsgResponse = MsgBox(Msg, Msgstyle, Caption)
-                            If MsgResponse = MsgBoxResult.Ok Then
-
-                            End If
                         End If
                     Else
 
@@ -151,8 +148,6 @@ Public Class FrmInicializacion
                         Msgstyle = MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly
                         Caption = "Especie sin seleccionar"
                         MsgResponse = MsgBox(Msg, Msgstyle, Caption)
-                        If MsgResponse = MsgBoxResult.Ok Then
-                        End If
                     End If
 
                 Case MouseButtons.Right
@@ -415,8 +410,6 @@ Public Class FrmInicializacion
             caption = "Advertencia"
             Dim response As Integer
             response = MsgBox(Msg, Msgstyle, caption)
-            If response = MsgBoxResult.Ok Then
-            End If
         End If
 
     End Sub
