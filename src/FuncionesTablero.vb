@@ -58,7 +58,6 @@ Module FuncionesTablero
     ''' because an index of -1 makes Tipos(...) throw.
     ''' </summary>
     Public Sub PintarPlantas(ByRef PB As PictureBox, ByVal XCas As Integer, ByVal YCas As Integer, ByVal Pl() As Estructuras.Planta)
-        Dim Pincel As New Pen(System.Drawing.Color.Black)
         Dim Objeto As System.Drawing.Graphics
         Dim I As Integer
         Dim CoorPlantX, CoorPlantY As Integer
@@ -75,7 +74,6 @@ Module FuncionesTablero
             Next
         End If
         Objeto.Dispose()
-        Pincel.Dispose()
     End Sub
     ''' <summary>
     ''' Returns the first plant on Cas, or "" if none. Plantas must not be Nothing, because UBound
@@ -97,7 +95,6 @@ Module FuncionesTablero
     ''' Same as PintarPlantas, but each circle is one pixel narrower and shorter than its cell.
     ''' </summary>
     Public Sub PintarPlantasBolas(ByRef PB As PictureBox, ByVal XCas As Integer, ByVal YCas As Integer, ByVal Pl() As Estructuras.Planta)
-        Dim Pincel As New Pen(System.Drawing.Color.Black)
         Dim Objeto As System.Drawing.Graphics
         Dim I As Integer
         Dim CoorPlantX, CoorPlantY As Integer
@@ -113,6 +110,5 @@ Module FuncionesTablero
             Next
         End If
         Objeto.Dispose()
-        Pincel.Dispose()
     End Sub
 End Module
