@@ -38,23 +38,23 @@ Module ConfiguraIdiomas
         ' The file lives beside the executable.
         RutINILeng = Application.StartupPath & "\" & RUTAINILENG
         On Error GoTo ProblemsGenIni
-        Dim InputCfg As IO.StreamWriter
+        Dim OutputCfg As IO.StreamWriter
 
         'Los idiomas que ya están traducidos.
-        InputCfg = IO.File.AppendText(RutINILeng)
-        InputCfg.WriteLine(ESPAÑOL & "#" & ACTUALCOMP)
-        InputCfg.WriteLine(INGLES & "#" & OTROPARCIAL)
-        InputCfg.Write(ESPERANTO & "#" & OTROPARCIAL)
+        OutputCfg = IO.File.AppendText(RutINILeng)
+        OutputCfg.WriteLine(ESPAÑOL & "#" & ACTUALCOMP)
+        OutputCfg.WriteLine(INGLES & "#" & OTROPARCIAL)
+        OutputCfg.Write(ESPERANTO & "#" & OTROPARCIAL)
 
 
-        InputCfg.Close()
+        OutputCfg.Close()
         On Error GoTo 0
 
         Return True
 
 ProblemsGenIni:
         ' On any error the writer is closed if it was opened, and False is returned.
-        If InputCfg IsNot Nothing Then InputCfg.Close()
+        If OutputCfg IsNot Nothing Then OutputCfg.Close()
         Return False
 
 
@@ -68,13 +68,13 @@ ProblemsGenIni:
         Dim RutCfg As String
         RutCfg = Application.StartupPath & "\" & RUTAINILENG
         On Error GoTo ProblemsrConfiguraVer
-        Dim OutputCfg As IO.TextReader
+        Dim InputCfg As IO.TextReader
         Dim CadCfg As String, vCad() As String
         Dim N As Integer 'Líneas del IG
-        OutputCfg = IO.File.OpenText(RutCfg)
+        InputCfg = IO.File.OpenText(RutCfg)
         CadCfg = ""
         Do
-            CadCfg = OutputCfg.ReadLine
+            CadCfg = InputCfg.ReadLine
             ' VB's = treats Nothing as equal to "", so this ends the loop both at end of file and
             ' at the first blank line. Lines after a blank line are ignored.
             If CadCfg = "" Then Exit Do
@@ -115,11 +115,11 @@ ProblemsGenIni:
             End With
         Loop While CadCfg <> ""
 
-        OutputCfg.Close()
+        InputCfg.Close()
         On Error GoTo 0
         Return Idioms
 ProblemsrConfiguraVer:
-        If OutputCfg IsNot Nothing Then OutputCfg.Close()
+        If InputCfg IsNot Nothing Then InputCfg.Close()
         ' Any error, including a missing file, gives Nothing rather than a partial list, so
         ' callers must test for Nothing.
         Return Nothing

@@ -1,4 +1,4 @@
-Imports System.io
+Imports System.IO
 Imports System.Math
 
 ''' <summary>
