@@ -55,24 +55,25 @@ Module FuncionesGenerales
     End Function
     ''' <summary>
     ''' Splits on "#", with no "#" kept. Empty pieces stay Nothing: "" gives one Nothing element,
-    ''' and "a#" gives {"a", Nothing}. NumCiclos is Short, so more than 32767 separators overflow.
+    ''' and "a#" gives {"a", Nothing}. NumSeparadores is Short, so more than 32767 separators
+    ''' overflow.
     ''' </summary>
     Public Function DivideCad(ByVal Cad As String) As String()
-        Dim NumDia() As String
-        Dim NumCiclos As Short
+        Dim Partes() As String
+        Dim NumSeparadores As Short
         Dim i As Short
         Dim Letra As String
-        ReDim NumDia(0)
+        ReDim Partes(0)
         For i = 1 To Len(Cad)
             Letra = Mid(Cad, i, 1)
             If Letra = "#" Then
-                NumCiclos = NumCiclos + 1
-                ReDim Preserve NumDia(NumCiclos)
+                NumSeparadores = NumSeparadores + 1
+                ReDim Preserve Partes(NumSeparadores)
             Else
-                NumDia(NumCiclos) += Letra
+                Partes(NumSeparadores) += Letra
             End If
         Next
-        Return NumDia
+        Return Partes
     End Function
     ''' <summary>
     ''' False when Mat is Nothing or no plant is on Cas.
