@@ -25,7 +25,7 @@ Module EjecucionModelo
         Dim PosPuntosSem() As Point
         Dim Participa As Boolean
         Dim NPlantas As Integer
-        Dim PosPlantas() As Estructuras.Planta
+        Dim PlantasVivas() As Estructuras.Planta
         Dim Pos As String
         Dim Existe As Boolean, Ocupada As Boolean
         Dim F As Integer, G As Integer
@@ -185,14 +185,14 @@ Module EjecucionModelo
             ' dead entries.
             If Plantas(i).Ident.Nombre <> "Muerta" Then
                 'Hay que darla una nueva posición en el vector de plantas actuales
-                If IsNothing(PosPlantas) = True Then
+                If IsNothing(PlantasVivas) = True Then
                     NPlantas = -1
                 Else
-                    NPlantas = UBound(PosPlantas)
+                    NPlantas = UBound(PlantasVivas)
                 End If
-                ReDim Preserve PosPlantas(NPlantas + 1)
+                ReDim Preserve PlantasVivas(NPlantas + 1)
 
-                With PosPlantas(NPlantas + 1)
+                With PlantasVivas(NPlantas + 1)
                     .Ident.Nombre = Plantas(i).Ident.Nombre
                     .Ident.Color = Plantas(i).Ident.Color
                     .Genotipo = Plantas(i).Genotipo
@@ -210,10 +210,10 @@ Module EjecucionModelo
         ' This leaves an empty array rather than Nothing, so UBound below gives -1 and the first
         ' new plant goes at index 0.
         ReDim Plantas(-1)
-        If IsNothing(PosPlantas) = False Then
-            ReDim Plantas(UBound(PosPlantas))
-            For i = 0 To UBound(PosPlantas)
-                Plantas(i) = PosPlantas(i)
+        If IsNothing(PlantasVivas) = False Then
+            ReDim Plantas(UBound(PlantasVivas))
+            For i = 0 To UBound(PlantasVivas)
+                Plantas(i) = PlantasVivas(i)
             Next
         End If
 
